@@ -34,6 +34,7 @@ Partial Class Public_GetArticle
         Dim NewsRows As New List(Of ClsBackOffice.News_ContentData)
 
         NewsRows = ClsBackOffice.ManageBackOffice.News_ListContent(objDB, objCnn, -1, -1, contentID, -1, 1)
+        If NewsRows.Count = 0 Then Exit Sub
 
         ' Only the first returned row is displayed.
         titleHeader.InnerHtml = NewsRows(0).Title.ToString

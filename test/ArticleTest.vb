@@ -11,6 +11,6 @@ Public Class ArticleTest
         Dim html = client.GetStringAsync(Page & "2").Result
         StringAssert.Contains(html, ">Second title</h1>")
         StringAssert.Contains(html, ">Second detail</div>")
-        Assert.AreEqual(500, CInt(client.GetAsync(Page & "3").Result.StatusCode))
+        Assert.IsFalse(client.GetStringAsync(Page & "3").Result.Contains("Third"))
     End Sub
 End Class
