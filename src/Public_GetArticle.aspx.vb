@@ -37,8 +37,8 @@ Partial Class Public_GetArticle
         If NewsRows.Count = 0 Then Exit Sub
 
         ' Only the first returned row is displayed.
-        titleHeader.InnerHtml = NewsRows(0).Title.ToString
-        contentDetail.InnerHtml = NewsRows(0).Detail.ToString
+        titleHeader.InnerHtml = NewsRows(0).Title
+        contentDetail.InnerHtml = NewsRows(0).Detail
 
     End Sub
 End Class
