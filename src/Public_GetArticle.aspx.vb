@@ -31,9 +31,7 @@ Partial Class Public_GetArticle
     End Sub
 
     Public Sub GetNews(ByVal contentID As Integer)
-        Dim NewsRows As New List(Of ClsBackOffice.News_ContentData)
-
-        NewsRows = ClsBackOffice.ManageBackOffice.News_ListContent(objDB, objCnn, -1, -1, contentID, -1, 1)
+        Dim NewsRows As List(Of ClsBackOffice.News_ContentData) = ClsBackOffice.ManageBackOffice.News_ListContent(objDB, objCnn, -1, -1, contentID, -1, 1)
         If NewsRows.Count = 0 Then Exit Sub
 
         ' Only the first returned row is displayed.
